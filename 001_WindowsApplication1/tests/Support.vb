@@ -38,7 +38,7 @@ Public MustInherit Class FormsTest
         Return CType(target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target), T)
     End Function
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
         Forms.Form1 = Nothing
         Forms.Form2 = Nothing
         Forms.Form3 = Nothing
