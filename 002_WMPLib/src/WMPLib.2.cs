@@ -1,7 +1,7 @@
 namespace WMPLib {
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ClassInterface(System.Runtime.InteropServices.ClassInterfaceType.None)]
-    public sealed partial class IWMPSliderCtrlEvents_SinkHelper : WMPLib.IWMPSliderCtrlEvents {
+    public sealed partial class IWMPSliderCtrlEvents_SinkHelper : WMPLib.IWMPCustomSliderCtrlEvents {
         /// <summary>
         /// A delegate holding several targets runs them in order. If one target throws, the rest
         /// are skipped and the exception leaves this method back to the caller that raised the

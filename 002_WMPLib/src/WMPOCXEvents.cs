@@ -174,4 +174,172 @@ namespace WMPLib
 
   [ComVisible(false)]
   public delegate void _WMPOCXEvents_CdromRipMediaErrorEventHandler([In, MarshalAs(UnmanagedType.Interface)] IWMPCdromRip pCdromRip, [In, MarshalAs(UnmanagedType.IDispatch)] object pMedia);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_CdromRipStateChangeEventHandler([In, MarshalAs(UnmanagedType.Interface)] IWMPCdromRip pCdromRip, [In] WMPRipState wmprs);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_ClickEventHandler([In] short nButton, [In] short nShiftState, [In] int fX, [In] int fY);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_CreatePartnershipCompleteEventHandler([In, MarshalAs(UnmanagedType.Interface)] IWMPSyncDevice pDevice, [In, MarshalAs(UnmanagedType.Error)] int hrResult);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_CurrentItemChangeEventHandler([In, MarshalAs(UnmanagedType.IDispatch)] object pdispMedia);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_CurrentMediaItemAvailableEventHandler([In, MarshalAs(UnmanagedType.BStr)] string bstrItemName);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_CurrentPlaylistChangeEventHandler([In] WMPPlaylistChangeEventType change);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_CurrentPlaylistItemAvailableEventHandler([In, MarshalAs(UnmanagedType.BStr)] string bstrItemName);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_DeviceConnectEventHandler([In, MarshalAs(UnmanagedType.Interface)] IWMPSyncDevice pDevice);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_DeviceDisconnectEventHandler([In, MarshalAs(UnmanagedType.Interface)] IWMPSyncDevice pDevice);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_DeviceEstimationEventHandler([In, MarshalAs(UnmanagedType.Interface)] IWMPSyncDevice pDevice, [In, MarshalAs(UnmanagedType.Error)] int hrResult, [In] long qwEstimatedUsedSpace, [In] long qwEstimatedSpace);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_DeviceStatusChangeEventHandler([In, MarshalAs(UnmanagedType.Interface)] IWMPSyncDevice pDevice, [In] WMPDeviceStatus NewStatus);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_DeviceSyncErrorEventHandler([In, MarshalAs(UnmanagedType.Interface)] IWMPSyncDevice pDevice, [In, MarshalAs(UnmanagedType.IDispatch)] object pMedia);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_DeviceSyncStateChangeEventHandler([In, MarshalAs(UnmanagedType.Interface)] IWMPSyncDevice pDevice, [In] WMPSyncState NewState);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_DisconnectEventHandler([In] int Result);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_DomainChangeEventHandler([In, MarshalAs(UnmanagedType.BStr)] string strDomain);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_DoubleClickEventHandler([In] short nButton, [In] short nShiftState, [In] int fX, [In] int fY);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_DurationUnitChangeEventHandler([In] int NewDurationUnit);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_EndOfStreamEventHandler([In] int Result);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_ErrorEventHandler();
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_FolderScanStateChangeEventHandler([In] WMPFolderScanState wmpfss);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_KeyDownEventHandler([In] short nKeyCode, [In] short nShiftState);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_KeyPressEventHandler([In] short nKeyAscii);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_KeyUpEventHandler([In] short nKeyCode, [In] short nShiftState);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_LibraryConnectEventHandler([In, MarshalAs(UnmanagedType.Interface)] IWMPLibrary pLibrary);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_LibraryDisconnectEventHandler([In, MarshalAs(UnmanagedType.Interface)] IWMPLibrary pLibrary);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_MarkerHitEventHandler([In] int MarkerNum);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_MediaChangeEventHandler([In, MarshalAs(UnmanagedType.IDispatch)] object Item);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_MediaCollectionAttributeStringAddedEventHandler([In, MarshalAs(UnmanagedType.BStr)] string bstrAttribName, [In, MarshalAs(UnmanagedType.BStr)] string bstrAttribVal);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_MediaCollectionAttributeStringChangedEventHandler([In, MarshalAs(UnmanagedType.BStr)] string bstrAttribName, [In, MarshalAs(UnmanagedType.BStr)] string bstrOldAttribVal, [In, MarshalAs(UnmanagedType.BStr)] string bstrNewAttribVal);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_MediaCollectionAttributeStringRemovedEventHandler([In, MarshalAs(UnmanagedType.BStr)] string bstrAttribName, [In, MarshalAs(UnmanagedType.BStr)] string bstrAttribVal);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_MediaCollectionChangeEventHandler();
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_MediaCollectionMediaAddedEventHandler([In, MarshalAs(UnmanagedType.IDispatch)] object pdispMedia);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_MediaCollectionMediaRemovedEventHandler([In, MarshalAs(UnmanagedType.IDispatch)] object pdispMedia);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_MediaErrorEventHandler([In, MarshalAs(UnmanagedType.IDispatch)] object pMediaObject);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_ModeChangeEventHandler([In, MarshalAs(UnmanagedType.BStr)] string ModeName, [In] bool NewValue);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_MouseDownEventHandler([In] short nButton, [In] short nShiftState, [In] int fX, [In] int fY);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_MouseMoveEventHandler([In] short nButton, [In] short nShiftState, [In] int fX, [In] int fY);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_MouseUpEventHandler([In] short nButton, [In] short nShiftState, [In] int fX, [In] int fY);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_NewStreamEventHandler();
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_OpenPlaylistSwitchEventHandler([In, MarshalAs(UnmanagedType.IDispatch)] object pItem);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_OpenStateChangeEventHandler([In] int NewState);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_PlayStateChangeEventHandler([In] int NewState);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_PlayerDockedStateChangeEventHandler();
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_PlayerReconnectEventHandler();
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_PlaylistChangeEventHandler([In, MarshalAs(UnmanagedType.IDispatch)] object Playlist, [In] WMPPlaylistChangeEventType change);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_PlaylistCollectionChangeEventHandler();
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_PlaylistCollectionPlaylistAddedEventHandler([In, MarshalAs(UnmanagedType.BStr)] string bstrPlaylistName);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_PlaylistCollectionPlaylistRemovedEventHandler([In, MarshalAs(UnmanagedType.BStr)] string bstrPlaylistName);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_PlaylistCollectionPlaylistSetAsDeletedEventHandler([In, MarshalAs(UnmanagedType.BStr)] string bstrPlaylistName, [In] bool varfIsDeleted);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_PositionChangeEventHandler([In] double oldPosition, [In] double newPosition);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_ScriptCommandEventHandler([In, MarshalAs(UnmanagedType.BStr)] string scType, [In, MarshalAs(UnmanagedType.BStr)] string Param);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_StatusChangeEventHandler();
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_StringCollectionChangeEventHandler([In, MarshalAs(UnmanagedType.IDispatch)] object pdispStringCollection, [In] WMPStringCollectionChangeEventType change, [In] int lCollectionIndex);
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_SwitchedToControlEventHandler();
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_SwitchedToPlayerApplicationEventHandler();
+
+  [ComVisible(false)]
+  public delegate void _WMPOCXEvents_WarningEventHandler([In] int WarningType, [In] int Param, [In, MarshalAs(UnmanagedType.BStr)] string Description);
 }
