@@ -72,6 +72,27 @@ Public Class PollTests
         Assert.Equal("http://stackoverflow.com/questions/51", queued(1))
     End Sub
 
+    <Fact>
+    Public Sub OnlyTheFirstTenTagsArePolled()
+        Dim tags As New List(Of String)
+        For t As Integer = 1 To 10
+            tags.Add("tag" + t.ToString())
+            For n As Integer = 1 To 15
+                Ask("tag" + t.ToString(), 1000 * t + n)
+            Next
+        Next
+        tags.Add("c#")
+        Follow(tags.ToArray())
+        Poll()
+        Ask("tag10", 10050)
+        Ask("c#", 50)
+
+        Dim queued() As String = Poll()
+
+        Assert.Equal(New String() {"tag10", "http://stackoverflow.com/questions/10050"}, queued.Take(2))
+        Assert.Equal(6, queued.Length)
+    End Sub
+
     Public Overrides Sub Dispose()
         MyBase.Dispose()
         File.Delete(questions)
