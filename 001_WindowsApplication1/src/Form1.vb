@@ -78,6 +78,7 @@ Public Class Form1
 
         savePath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         arrInd = 0
+        Array.Clear(tagArray, 0, tagArray.Length)
 
         If System.IO.Directory.Exists(savePath + "\SONotifier") Then
 
@@ -146,18 +147,23 @@ Public Class Form1
                             ' Each entry k sits at index k in the id and title lists but at k-1 in
                             ' the name, uri and summary lists, because the id and title lists
                             ' start with one element outside the entries.
-                            For k As Integer = 1 To ENTR_PER_TAG
+                            ' A feed with fewer entries is walked only as far as it goes.
+                            For k As Integer = 1 To Math.Min(ENTR_PER_TAG, xmlNodeId.Count - 1)
 
                                 ' oldEntryId holds the ids from every tag on the previous pass, so
                                 ' a question already seen under any tag is not announced again.
                                 If Not oldEntryId.Contains(xmlNodeId(k).InnerText) Then
 
-                                    quesQueue.Enqueue(Uri.UnescapeDataString(tagArray(s)))
-                                    quesQueue.Enqueue(xmlNodeId(k).InnerText)
-                                    quesQueue.Enqueue(xmlNodeAuthorName(k - 1).InnerText)
-                                    quesQueue.Enqueue(xmlNodeUri(k - 1).InnerText)
-                                    quesQueue.Enqueue(xmlNodeTitle(k).InnerText)
-                                    quesQueue.Enqueue(xmlNodeSummary(k - 1).InnerText)
+                                    ' Timer2 takes questions out on the UI thread, so the six strings
+                                    ' go in under the queue's lock.
+                                    SyncLock quesQueue
+                                        quesQueue.Enqueue(Uri.UnescapeDataString(tagArray(s)))
+                                        quesQueue.Enqueue(xmlNodeId(k).InnerText)
+                                        quesQueue.Enqueue(xmlNodeAuthorName(k - 1).InnerText)
+                                        quesQueue.Enqueue(xmlNodeUri(k - 1).InnerText)
+                                        quesQueue.Enqueue(xmlNodeTitle(k).InnerText)
+                                        quesQueue.Enqueue(xmlNodeSummary(k - 1).InnerText)
+                                    End SyncLock
 
                                     Console.WriteLine(xmlNodeId(k).InnerText)
 
@@ -189,6 +195,9 @@ Public Class Form1
 
     Private Sub updateOldHashTable()
 
+        ' A failing statement is skipped here too, so one bad tag does not end the loop for the rest.
+        On Error Resume Next
+
         ' Rebuilt from scratch each pass, so tags no longer listed drop out.
         oldTable.Clear()
 
@@ -197,7 +206,7 @@ Public Class Form1
             If tagArray(t) <> vbNullString Then
 
                 ' Hashtable.Add throws on a key already present, so a tag listed twice in tags.txt
-                ' raises an error here.
+                ' keeps its first value.
                 oldTable.Add(tagArray(t), xmlDoc(t).GetElementsByTagName("updated").Item(0).InnerText)
 
             End If
@@ -207,6 +216,9 @@ Public Class Form1
     End Sub
 
     Private Sub updateOldEntryId()
+
+        ' A feed with fewer entries, or none, is skipped past without ending the loop.
+        On Error Resume Next
 
         oldEntryId.Clear()
 
@@ -243,96 +255,99 @@ Public Class Form1
 
         ' quesQueue holds six strings per question in this order: tag, id, author name, author
         ' uri, title, summary. Each branch must dequeue all six in that order.
-        If quesQueue.Count > 0 Then
-            ' There are three notice slots, and the first free one is used. Showing a later slot
-            ' resets the earlier ones' hold to 140 ticks so they stay up together.
-            If Not Form2.Visible And Not Form5.Visible And Not Form6.Visible Then
-                ' Opacity starts near zero before the form is shown so it fades in rather than
-                ' flashing.
-                Form2.Opacity = 0.01
-                fade2Flag = 1
-                Form2.Visible = True
-                Form2.Label1.Text = quesQueue.Dequeue() + " - StackOverflow"
-                Form2.id.Text = quesQueue.Dequeue()
-                Form2.LinkLabel3.Text = quesQueue.Dequeue()
-                Form2.authoruri.Text = quesQueue.Dequeue()
-                Form2.LinkLabel2.Text = quesQueue.Dequeue()
-                Form2.summary.Text = quesQueue.Dequeue()
+        ' The worker adds questions on its own thread, so they are taken out under the queue's lock.
+        SyncLock quesQueue
+            If quesQueue.Count > 0 Then
+                ' There are three notice slots, and the first free one is used. Showing a later slot
+                ' resets the earlier ones' hold to 140 ticks so they stay up together.
+                If Not Form2.Visible And Not Form5.Visible And Not Form6.Visible Then
+                    ' Opacity starts near zero before the form is shown so it fades in rather than
+                    ' flashing.
+                    Form2.Opacity = 0.01
+                    fade2Flag = 1
+                    Form2.Visible = True
+                    Form2.Label1.Text = quesQueue.Dequeue() + " - StackOverflow"
+                    Form2.id.Text = quesQueue.Dequeue()
+                    Form2.LinkLabel3.Text = quesQueue.Dequeue()
+                    Form2.authoruri.Text = quesQueue.Dequeue()
+                    Form2.LinkLabel2.Text = quesQueue.Dequeue()
+                    Form2.summary.Text = quesQueue.Dequeue()
 
-                ' History is capped at 120 strings (20 questions of 6). Past that, the oldest
-                ' question's six strings are dropped.
-                If dataGridQueue.Count > 120 Then
-                    For i As Integer = 1 To 6
-                        dataGridQueue.Dequeue()
-                    Next
+                    ' History is capped at 120 strings (20 questions of 6). Past that, the oldest
+                    ' question's six strings are dropped.
+                    If dataGridQueue.Count > 120 Then
+                        For i As Integer = 1 To 6
+                            dataGridQueue.Dequeue()
+                        Next
+                    End If
+                    ' History stores each question in a different order from quesQueue: label text,
+                    ' author name, title, id, author uri, summary.
+                    dataGridQueue.Enqueue(Form2.Label1.Text)
+                    dataGridQueue.Enqueue(Form2.LinkLabel3.Text)
+                    dataGridQueue.Enqueue(Form2.LinkLabel2.Text)
+                    dataGridQueue.Enqueue(Form2.id.Text)
+                    dataGridQueue.Enqueue(Form2.authoruri.Text)
+                    dataGridQueue.Enqueue(Form2.summary.Text)
+
+                    notify.Play()
+
+                ElseIf Not Form5.Visible And Form2.Visible And Not Form6.Visible Then
+                    waitforFade2 = 140
+                    Form5.Opacity = 0.01
+                    fade5Flag = 1
+                    Form5.Visible = True
+                    Form5.Label1.Text = quesQueue.Dequeue() + " - StackOverflow"
+                    Form5.id.Text = quesQueue.Dequeue()
+                    Form5.LinkLabel3.Text = quesQueue.Dequeue()
+                    Form5.authoruri.Text = quesQueue.Dequeue()
+                    Form5.LinkLabel2.Text = quesQueue.Dequeue()
+                    Form5.summary.Text = quesQueue.Dequeue()
+
+                    If dataGridQueue.Count > 120 Then
+                        For i As Integer = 1 To 6
+                            dataGridQueue.Dequeue()
+                        Next
+                    End If
+                    dataGridQueue.Enqueue(Form5.Label1.Text)
+                    dataGridQueue.Enqueue(Form5.LinkLabel3.Text)
+                    dataGridQueue.Enqueue(Form5.LinkLabel2.Text)
+                    dataGridQueue.Enqueue(Form5.id.Text)
+                    dataGridQueue.Enqueue(Form5.authoruri.Text)
+                    dataGridQueue.Enqueue(Form5.summary.Text)
+
+                    notify.Play()
+
+                ElseIf Not Form6.Visible And Form2.Visible And Form2.Visible Then
+                    waitforFade2 = 140
+                    waitforFade5 = 140
+                    Form6.Opacity = 0.01
+                    fade6Flag = 1
+                    Form6.Visible = True
+                    Form6.Label1.Text = quesQueue.Dequeue() + " - StackOverflow"
+                    Form6.id.Text = quesQueue.Dequeue()
+                    Form6.LinkLabel3.Text = quesQueue.Dequeue()
+                    Form6.authoruri.Text = quesQueue.Dequeue()
+                    Form6.LinkLabel2.Text = quesQueue.Dequeue()
+                    Form6.summary.Text = quesQueue.Dequeue()
+
+                    If dataGridQueue.Count > 600 Then
+                        For i As Integer = 1 To 6
+                            dataGridQueue.Dequeue()
+                        Next
+                    End If
+                    dataGridQueue.Enqueue(Form6.Label1.Text)
+                    dataGridQueue.Enqueue(Form6.LinkLabel3.Text)
+                    dataGridQueue.Enqueue(Form6.LinkLabel2.Text)
+                    dataGridQueue.Enqueue(Form6.id.Text)
+                    dataGridQueue.Enqueue(Form6.authoruri.Text)
+                    dataGridQueue.Enqueue(Form6.summary.Text)
+
+                    notify.Play()
+
                 End If
-                ' History stores each question in a different order from quesQueue: label text,
-                ' author name, title, id, author uri, summary.
-                dataGridQueue.Enqueue(Form2.Label1.Text)
-                dataGridQueue.Enqueue(Form2.LinkLabel3.Text)
-                dataGridQueue.Enqueue(Form2.LinkLabel2.Text)
-                dataGridQueue.Enqueue(Form2.id.Text)
-                dataGridQueue.Enqueue(Form2.authoruri.Text)
-                dataGridQueue.Enqueue(Form2.summary.Text)
-
-                notify.Play()
-
-            ElseIf Not Form5.Visible And Form2.Visible And Not Form6.Visible Then
-                waitforFade2 = 140
-                Form5.Opacity = 0.01
-                fade5Flag = 1
-                Form5.Visible = True
-                Form5.Label1.Text = quesQueue.Dequeue() + " - StackOverflow"
-                Form5.id.Text = quesQueue.Dequeue()
-                Form5.LinkLabel3.Text = quesQueue.Dequeue()
-                Form5.authoruri.Text = quesQueue.Dequeue()
-                Form5.LinkLabel2.Text = quesQueue.Dequeue()
-                Form5.summary.Text = quesQueue.Dequeue()
-
-                If dataGridQueue.Count > 120 Then
-                    For i As Integer = 1 To 6
-                        dataGridQueue.Dequeue()
-                    Next
-                End If
-                dataGridQueue.Enqueue(Form5.Label1.Text)
-                dataGridQueue.Enqueue(Form5.LinkLabel3.Text)
-                dataGridQueue.Enqueue(Form5.LinkLabel2.Text)
-                dataGridQueue.Enqueue(Form5.id.Text)
-                dataGridQueue.Enqueue(Form5.authoruri.Text)
-                dataGridQueue.Enqueue(Form5.summary.Text)
-
-                notify.Play()
-
-            ElseIf Not Form6.Visible And Form2.Visible And Form2.Visible Then
-                waitforFade2 = 140
-                waitforFade5 = 140
-                Form6.Opacity = 0.01
-                fade6Flag = 1
-                Form6.Visible = True
-                Form6.Label1.Text = quesQueue.Dequeue() + " - StackOverflow"
-                Form6.id.Text = quesQueue.Dequeue()
-                Form6.LinkLabel3.Text = quesQueue.Dequeue()
-                Form6.authoruri.Text = quesQueue.Dequeue()
-                Form6.LinkLabel2.Text = quesQueue.Dequeue()
-                Form6.summary.Text = quesQueue.Dequeue()
-
-                If dataGridQueue.Count > 600 Then
-                    For i As Integer = 1 To 6
-                        dataGridQueue.Dequeue()
-                    Next
-                End If
-                dataGridQueue.Enqueue(Form6.Label1.Text)
-                dataGridQueue.Enqueue(Form6.LinkLabel3.Text)
-                dataGridQueue.Enqueue(Form6.LinkLabel2.Text)
-                dataGridQueue.Enqueue(Form6.id.Text)
-                dataGridQueue.Enqueue(Form6.authoruri.Text)
-                dataGridQueue.Enqueue(Form6.summary.Text)
-
-                notify.Play()
 
             End If
-
-        End If
+        End SyncLock
 
         ' Form1 appears only at start. The first Timer2 tick, after 6 s, hides it, and each later
         ' tick keeps it hidden.

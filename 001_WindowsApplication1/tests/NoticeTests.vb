@@ -34,6 +34,33 @@ Public Class NoticeTests
     End Sub
 
     <Fact>
+    Public Sub TickWaitsForAQuestionThatIsStillBeingQueued()
+        Dim queued As Queue(Of String) = Field(Of Queue(Of String))(main, "quesQueue")
+        Dim halfQueued As New Threading.ManualResetEvent(False)
+        Dim worker As New Threading.Thread(
+            Sub()
+                SyncLock queued
+                    queued.Enqueue("c#")
+                    queued.Enqueue("http://q/1")
+                    queued.Enqueue("user1")
+                    halfQueued.Set()
+                    Threading.Thread.Sleep(300)
+                    queued.Enqueue("http://u/1")
+                    queued.Enqueue("Title 1")
+                    queued.Enqueue("Summary 1")
+                End SyncLock
+            End Sub)
+        worker.Start()
+        halfQueued.WaitOne()
+
+        Raise(main, "Timer2_Tick")
+
+        Assert.Equal("Summary 1", Forms.Form2.summary.Text)
+        Assert.Empty(queued)
+        worker.Join()
+    End Sub
+
+    <Fact>
     Public Sub Timer3FadesANoticeInHoldsItFadesItOutAndHidesIt()
         Queue("c#", 1)
         Raise(main, "Timer2_Tick")

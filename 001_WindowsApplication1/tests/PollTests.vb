@@ -93,6 +93,37 @@ Public Class PollTests
         Assert.Equal(6, queued.Length)
     End Sub
 
+    <Fact>
+    Public Sub RemovedTagIsNoLongerPolled()
+        Follow("c#", "python")
+        Poll()
+        Follow("c#")
+        Ask("python", 117)
+        Ask("c#", 17)
+
+        Dim queued() As String = Poll()
+
+        Assert.Equal(6, queued.Length)
+        Assert.Equal("http://stackoverflow.com/questions/17", queued(1))
+    End Sub
+
+    <Fact>
+    Public Sub ShortFeedOrRepeatedTagCostsNoOtherTagItsBaselineOrSeenIds()
+        For n As Integer = 1 To 3
+            Ask("tiny", 900 + n)
+        Next
+        Follow("tiny", "c#", "c#", "python")
+        Poll()
+        Ask("tiny", 904)
+        Ask("python", 117)
+
+        Dim queued() As String = Poll()
+
+        Assert.Equal(12, queued.Length)
+        Assert.Equal(New String() {"tiny", "http://stackoverflow.com/questions/904", "user904"}, queued.Take(3))
+        Assert.Equal(New String() {"python", "http://stackoverflow.com/questions/117", "user117"}, queued.Skip(6).Take(3))
+    End Sub
+
     Public Overrides Sub Dispose()
         MyBase.Dispose()
         File.Delete(questions)
