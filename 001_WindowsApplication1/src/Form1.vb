@@ -260,7 +260,7 @@ Public Class Form1
             If quesQueue.Count > 0 Then
                 ' There are three notice slots, and the first free one is used. Showing a later slot
                 ' resets the earlier ones' hold to 140 ticks so they stay up together.
-                If Not Form2.Visible And Not Form5.Visible And Not Form6.Visible Then
+                If Not Form2.Visible Then
                     ' Opacity starts near zero before the form is shown so it fades in rather than
                     ' flashing.
                     Form2.Opacity = 0.01
@@ -291,7 +291,7 @@ Public Class Form1
 
                     notify.Play()
 
-                ElseIf Not Form5.Visible And Form2.Visible And Not Form6.Visible Then
+                ElseIf Not Form5.Visible Then
                     waitforFade2 = 140
                     Form5.Opacity = 0.01
                     fade5Flag = 1
@@ -317,7 +317,7 @@ Public Class Form1
 
                     notify.Play()
 
-                ElseIf Not Form6.Visible And Form2.Visible And Form2.Visible Then
+                ElseIf Not Form6.Visible Then
                     waitforFade2 = 140
                     waitforFade5 = 140
                     Form6.Opacity = 0.01
@@ -330,7 +330,7 @@ Public Class Form1
                     Form6.LinkLabel2.Text = quesQueue.Dequeue()
                     Form6.summary.Text = quesQueue.Dequeue()
 
-                    If dataGridQueue.Count > 600 Then
+                    If dataGridQueue.Count > 120 Then
                         For i As Integer = 1 To 6
                             dataGridQueue.Dequeue()
                         Next
