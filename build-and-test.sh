@@ -5,16 +5,16 @@ set -euo pipefail
 cd "$(dirname "$0")"
 
 projects=(
-  001_WindowsApplication1/src/WindowsApplication1.vbproj
-  001_WindowsApplication1/tests/WindowsApplication1.Tests.vbproj
+  WindowsApplication1/src/WindowsApplication1.vbproj
+  WindowsApplication1/tests/WindowsApplication1.Tests.vbproj
   stubs/FeedServer/FeedServer.vbproj
-  002_WMPLib/src/Interop.WMPLib.csproj
-  002_WMPLib/tests/Interop.WMPLib.Tests.csproj
-  002_WMPLib/example/Example.csproj
+  WMPLib/src/Interop.WMPLib.csproj
+  WMPLib/tests/Interop.WMPLib.Tests.csproj
+  WMPLib/example/Example.csproj
 )
 tests=(
-  001_WindowsApplication1/tests/bin/Debug/net48/WindowsApplication1.Tests.dll
-  002_WMPLib/tests/bin/Debug/net48/Interop.WMPLib.Tests.dll
+  WindowsApplication1/tests/bin/Debug/net48/WindowsApplication1.Tests.dll
+  WMPLib/tests/bin/Debug/net48/Interop.WMPLib.Tests.dll
 )
 for p in "${projects[@]}"; do
   dotnet build "$p" -nologo -v q
