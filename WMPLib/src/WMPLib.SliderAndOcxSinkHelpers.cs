@@ -55,10 +55,10 @@ namespace WMPLib {
         /// a handler later does not replay earlier events. Every method in this class follows the
         /// same rule.
         /// </summary>
-        public void DomainChange(string a) {
+        public void DomainChange(string strDomain) {
             if (m_DomainChangeDelegate != null)
             {
-                this.m_DomainChangeDelegate(a);
+                this.m_DomainChangeDelegate(strDomain);
                 return;
             }
         }
@@ -95,17 +95,17 @@ namespace WMPLib {
         /// check. DoubleClick, MouseDown, MouseMove and MouseUp pass their values through the same
         /// way.
         /// </summary>
-        public void Click(short a, short b, int c, int d) {
+        public void Click(short nButton, short nShiftState, int fX, int fY) {
             if (m_ClickDelegate != null)
             {
-                this.m_ClickDelegate(a, b, c, d);
+                this.m_ClickDelegate(nButton, nShiftState, fX, fY);
                 return;
             }
         }
-        public void DoubleClick(short a, short b, int c, int d) {
+        public void DoubleClick(short nButton, short nShiftState, int fX, int fY) {
             if (m_DoubleClickDelegate != null)
             {
-                this.m_DoubleClickDelegate(a, b, c, d);
+                this.m_DoubleClickDelegate(nButton, nShiftState, fX, fY);
                 return;
             }
         }
@@ -113,48 +113,48 @@ namespace WMPLib {
         /// Both values reach the handler exactly as received. KeyUp below passes its two values the
         /// same way.
         /// </summary>
-        public void KeyDown(short a, short b) {
+        public void KeyDown(short nKeyCode, short nShiftState) {
             if (m_KeyDownDelegate != null)
             {
-                this.m_KeyDownDelegate(a, b);
+                this.m_KeyDownDelegate(nKeyCode, nShiftState);
                 return;
             }
         }
         /// <summary>
         /// The single value is forwarded without conversion to a character.
         /// </summary>
-        public void KeyPress(short a) {
+        public void KeyPress(short nKeyAscii) {
             if (m_KeyPressDelegate != null)
             {
-                this.m_KeyPressDelegate(a);
+                this.m_KeyPressDelegate(nKeyAscii);
                 return;
             }
         }
-        public void KeyUp(short a, short b) {
+        public void KeyUp(short nKeyCode, short nShiftState) {
             if (m_KeyUpDelegate != null)
             {
-                this.m_KeyUpDelegate(a, b);
+                this.m_KeyUpDelegate(nKeyCode, nShiftState);
                 return;
             }
         }
-        public void MouseDown(short a, short b, int c, int d) {
+        public void MouseDown(short nButton, short nShiftState, int fX, int fY) {
             if (m_MouseDownDelegate != null)
             {
-                this.m_MouseDownDelegate(a, b, c, d);
+                this.m_MouseDownDelegate(nButton, nShiftState, fX, fY);
                 return;
             }
         }
-        public void MouseMove(short a, short b, int c, int d) {
+        public void MouseMove(short nButton, short nShiftState, int fX, int fY) {
             if (m_MouseMoveDelegate != null)
             {
-                this.m_MouseMoveDelegate(a, b, c, d);
+                this.m_MouseMoveDelegate(nButton, nShiftState, fX, fY);
                 return;
             }
         }
-        public void MouseUp(short a, short b, int c, int d) {
+        public void MouseUp(short nButton, short nShiftState, int fX, int fY) {
             if (m_MouseUpDelegate != null)
             {
-                this.m_MouseUpDelegate(a, b, c, d);
+                this.m_MouseUpDelegate(nButton, nShiftState, fX, fY);
                 return;
             }
         }
@@ -162,17 +162,17 @@ namespace WMPLib {
         /// The device reference is forwarded as received, and a null reference is passed on rather
         /// than rejected.
         /// </summary>
-        public void DeviceConnect(WMPLib.IWMPSyncDevice a) {
+        public void DeviceConnect(WMPLib.IWMPSyncDevice pDevice) {
             if (m_DeviceConnectDelegate != null)
             {
-                this.m_DeviceConnectDelegate(a);
+                this.m_DeviceConnectDelegate(pDevice);
                 return;
             }
         }
-        public void DeviceDisconnect(WMPLib.IWMPSyncDevice a) {
+        public void DeviceDisconnect(WMPLib.IWMPSyncDevice pDevice) {
             if (m_DeviceDisconnectDelegate != null)
             {
-                this.m_DeviceDisconnectDelegate(a);
+                this.m_DeviceDisconnectDelegate(pDevice);
                 return;
             }
         }
@@ -180,17 +180,17 @@ namespace WMPLib {
         /// The status value is passed through as given. An enum value outside the declared members
         /// still reaches the handler unchanged.
         /// </summary>
-        public void DeviceStatusChange(WMPLib.IWMPSyncDevice a, WMPLib.WMPDeviceStatus b) {
+        public void DeviceStatusChange(WMPLib.IWMPSyncDevice pDevice, WMPLib.WMPDeviceStatus NewStatus) {
             if (m_DeviceStatusChangeDelegate != null)
             {
-                this.m_DeviceStatusChangeDelegate(a, b);
+                this.m_DeviceStatusChangeDelegate(pDevice, NewStatus);
                 return;
             }
         }
-        public void DeviceSyncStateChange(WMPLib.IWMPSyncDevice a, WMPLib.WMPSyncState b) {
+        public void DeviceSyncStateChange(WMPLib.IWMPSyncDevice pDevice, WMPLib.WMPSyncState NewState) {
             if (m_DeviceSyncStateChangeDelegate != null)
             {
-                this.m_DeviceSyncStateChangeDelegate(a, b);
+                this.m_DeviceSyncStateChangeDelegate(pDevice, NewState);
                 return;
             }
         }
@@ -199,17 +199,17 @@ namespace WMPLib {
         /// because nothing here inspects it. CdromRipMediaError, CdromBurnMediaError and MediaError
         /// hand over object arguments the same way.
         /// </summary>
-        public void DeviceSyncError(WMPLib.IWMPSyncDevice a, object b) {
+        public void DeviceSyncError(WMPLib.IWMPSyncDevice pDevice, object pMedia) {
             if (m_DeviceSyncErrorDelegate != null)
             {
-                this.m_DeviceSyncErrorDelegate(a, b);
+                this.m_DeviceSyncErrorDelegate(pDevice, pMedia);
                 return;
             }
         }
-        public void CreatePartnershipComplete(WMPLib.IWMPSyncDevice a, int b) {
+        public void CreatePartnershipComplete(WMPLib.IWMPSyncDevice pDevice, int hrResult) {
             if (m_CreatePartnershipCompleteDelegate != null)
             {
-                this.m_CreatePartnershipCompleteDelegate(a, b);
+                this.m_CreatePartnershipCompleteDelegate(pDevice, hrResult);
                 return;
             }
         }
@@ -217,45 +217,45 @@ namespace WMPLib {
         /// The device, the integer and both long values are forwarded without any arithmetic. Their
         /// ranges are whatever the caller supplied.
         /// </summary>
-        public void DeviceEstimation(WMPLib.IWMPSyncDevice a, int b, long c, long d) {
+        public void DeviceEstimation(WMPLib.IWMPSyncDevice pDevice, int hrResult, long qwEstimatedUsedSpace, long qwEstimatedSpace) {
             if (m_DeviceEstimationDelegate != null)
             {
-                this.m_DeviceEstimationDelegate(a, b, c, d);
+                this.m_DeviceEstimationDelegate(pDevice, hrResult, qwEstimatedUsedSpace, qwEstimatedSpace);
                 return;
             }
         }
-        public void CdromRipStateChange(WMPLib.IWMPCdromRip a, WMPLib.WMPRipState b) {
+        public void CdromRipStateChange(WMPLib.IWMPCdromRip pCdromRip, WMPLib.WMPRipState wmprs) {
             if (m_CdromRipStateChangeDelegate != null)
             {
-                this.m_CdromRipStateChangeDelegate(a, b);
+                this.m_CdromRipStateChangeDelegate(pCdromRip, wmprs);
                 return;
             }
         }
-        public void CdromRipMediaError(WMPLib.IWMPCdromRip a, object b) {
+        public void CdromRipMediaError(WMPLib.IWMPCdromRip pCdromRip, object pMedia) {
             if (m_CdromRipMediaErrorDelegate != null)
             {
-                this.m_CdromRipMediaErrorDelegate(a, b);
+                this.m_CdromRipMediaErrorDelegate(pCdromRip, pMedia);
                 return;
             }
         }
-        public void CdromBurnStateChange(WMPLib.IWMPCdromBurn a, WMPLib.WMPBurnState b) {
+        public void CdromBurnStateChange(WMPLib.IWMPCdromBurn pCdromBurn, WMPLib.WMPBurnState wmpbs) {
             if (m_CdromBurnStateChangeDelegate != null)
             {
-                this.m_CdromBurnStateChangeDelegate(a, b);
+                this.m_CdromBurnStateChangeDelegate(pCdromBurn, wmpbs);
                 return;
             }
         }
-        public void CdromBurnMediaError(WMPLib.IWMPCdromBurn a, object b) {
+        public void CdromBurnMediaError(WMPLib.IWMPCdromBurn pCdromBurn, object pMedia) {
             if (m_CdromBurnMediaErrorDelegate != null)
             {
-                this.m_CdromBurnMediaErrorDelegate(a, b);
+                this.m_CdromBurnMediaErrorDelegate(pCdromBurn, pMedia);
                 return;
             }
         }
-        public void CdromBurnError(WMPLib.IWMPCdromBurn a, int b) {
+        public void CdromBurnError(WMPLib.IWMPCdromBurn pCdromBurn, int hrError) {
             if (m_CdromBurnErrorDelegate != null)
             {
-                this.m_CdromBurnErrorDelegate(a, b);
+                this.m_CdromBurnErrorDelegate(pCdromBurn, hrError);
                 return;
             }
         }
@@ -263,24 +263,24 @@ namespace WMPLib {
         /// The library reference is handed over unchanged, with no null check on the argument
         /// itself.
         /// </summary>
-        public void LibraryConnect(WMPLib.IWMPLibrary a) {
+        public void LibraryConnect(WMPLib.IWMPLibrary pLibrary) {
             if (m_LibraryConnectDelegate != null)
             {
-                this.m_LibraryConnectDelegate(a);
+                this.m_LibraryConnectDelegate(pLibrary);
                 return;
             }
         }
-        public void LibraryDisconnect(WMPLib.IWMPLibrary a) {
+        public void LibraryDisconnect(WMPLib.IWMPLibrary pLibrary) {
             if (m_LibraryDisconnectDelegate != null)
             {
-                this.m_LibraryDisconnectDelegate(a);
+                this.m_LibraryDisconnectDelegate(pLibrary);
                 return;
             }
         }
-        public void FolderScanStateChange(WMPLib.WMPFolderScanState a) {
+        public void FolderScanStateChange(WMPLib.WMPFolderScanState wmpfss) {
             if (m_FolderScanStateChangeDelegate != null)
             {
-                this.m_FolderScanStateChangeDelegate(a);
+                this.m_FolderScanStateChangeDelegate(wmpfss);
                 return;
             }
         }
@@ -288,34 +288,34 @@ namespace WMPLib {
         /// The object, the change type and the integer are forwarded together in the order
         /// received. Nothing here validates the integer.
         /// </summary>
-        public void StringCollectionChange(object a, WMPLib.WMPStringCollectionChangeEventType b, int c) {
+        public void StringCollectionChange(object pdispStringCollection, WMPLib.WMPStringCollectionChangeEventType change, int lCollectionIndex) {
             if (m_StringCollectionChangeDelegate != null)
             {
-                this.m_StringCollectionChangeDelegate(a, b, c);
+                this.m_StringCollectionChangeDelegate(pdispStringCollection, change, lCollectionIndex);
                 return;
             }
         }
-        public void MediaCollectionMediaAdded(object a) {
+        public void MediaCollectionMediaAdded(object pdispMedia) {
             if (m_MediaCollectionMediaAddedDelegate != null)
             {
-                this.m_MediaCollectionMediaAddedDelegate(a);
+                this.m_MediaCollectionMediaAddedDelegate(pdispMedia);
                 return;
             }
         }
-        public void MediaCollectionMediaRemoved(object a) {
+        public void MediaCollectionMediaRemoved(object pdispMedia) {
             if (m_MediaCollectionMediaRemovedDelegate != null)
             {
-                this.m_MediaCollectionMediaRemovedDelegate(a);
+                this.m_MediaCollectionMediaRemovedDelegate(pdispMedia);
                 return;
             }
         }
         /// <summary>
         /// As with PlayStateChange, the state arrives and leaves as a plain int.
         /// </summary>
-        public void OpenStateChange(int a) {
+        public void OpenStateChange(int NewState) {
             if (m_OpenStateChangeDelegate != null)
             {
-                this.m_OpenStateChangeDelegate(a);
+                this.m_OpenStateChangeDelegate(NewState);
                 return;
             }
         }
@@ -323,17 +323,17 @@ namespace WMPLib {
         /// The integer state is forwarded as a raw int, not an enum, so the handler decides how to
         /// read it.
         /// </summary>
-        public void PlayStateChange(int a) {
+        public void PlayStateChange(int NewState) {
             if (m_PlayStateChangeDelegate != null)
             {
-                this.m_PlayStateChangeDelegate(a);
+                this.m_PlayStateChangeDelegate(NewState);
                 return;
             }
         }
-        public void AudioLanguageChange(int a) {
+        public void AudioLanguageChange(int LangID) {
             if (m_AudioLanguageChangeDelegate != null)
             {
-                this.m_AudioLanguageChangeDelegate(a);
+                this.m_AudioLanguageChangeDelegate(LangID);
                 return;
             }
         }
@@ -348,10 +348,10 @@ namespace WMPLib {
         /// Both strings go to the handler unchanged, and either may be null or empty. Any filtering
         /// of the command has to happen in the handler.
         /// </summary>
-        public void ScriptCommand(string a, string b) {
+        public void ScriptCommand(string scType, string Param) {
             if (m_ScriptCommandDelegate != null)
             {
-                this.m_ScriptCommandDelegate(a, b);
+                this.m_ScriptCommandDelegate(scType, Param);
                 return;
             }
         }
@@ -362,10 +362,10 @@ namespace WMPLib {
                 return;
             }
         }
-        public void Disconnect(int a) {
+        public void Disconnect(int Result) {
             if (m_DisconnectDelegate != null)
             {
-                this.m_DisconnectDelegate(a);
+                this.m_DisconnectDelegate(Result);
                 return;
             }
         }
@@ -373,10 +373,10 @@ namespace WMPLib {
         /// The flag goes to the handler unchanged. Each transition the caller reports is forwarded
         /// individually, with no coalescing.
         /// </summary>
-        public void Buffering(bool a) {
+        public void Buffering(bool Start) {
             if (m_BufferingDelegate != null)
             {
-                this.m_BufferingDelegate(a);
+                this.m_BufferingDelegate(Start);
                 return;
             }
         }
@@ -394,48 +394,48 @@ namespace WMPLib {
         /// The two integers and the string are forwarded as received. This method does not
         /// interpret, log or translate them.
         /// </summary>
-        public void Warning(int a, int b, string c) {
+        public void Warning(int WarningType, int Param, string Description) {
             if (m_WarningDelegate != null)
             {
-                this.m_WarningDelegate(a, b, c);
+                this.m_WarningDelegate(WarningType, Param, Description);
                 return;
             }
         }
-        public void EndOfStream(int a) {
+        public void EndOfStream(int Result) {
             if (m_EndOfStreamDelegate != null)
             {
-                this.m_EndOfStreamDelegate(a);
+                this.m_EndOfStreamDelegate(Result);
                 return;
             }
         }
         /// <summary>
         /// Both doubles go to the handler as received, without rounding or ordering checks.
         /// </summary>
-        public void PositionChange(double a, double b) {
+        public void PositionChange(double oldPosition, double newPosition) {
             if (m_PositionChangeDelegate != null)
             {
-                this.m_PositionChangeDelegate(a, b);
+                this.m_PositionChangeDelegate(oldPosition, newPosition);
                 return;
             }
         }
-        public void MarkerHit(int a) {
+        public void MarkerHit(int MarkerNum) {
             if (m_MarkerHitDelegate != null)
             {
-                this.m_MarkerHitDelegate(a);
+                this.m_MarkerHitDelegate(MarkerNum);
                 return;
             }
         }
-        public void DurationUnitChange(int a) {
+        public void DurationUnitChange(int NewDurationUnit) {
             if (m_DurationUnitChangeDelegate != null)
             {
-                this.m_DurationUnitChangeDelegate(a);
+                this.m_DurationUnitChangeDelegate(NewDurationUnit);
                 return;
             }
         }
-        public void CdromMediaChange(int a) {
+        public void CdromMediaChange(int CdromNum) {
             if (m_CdromMediaChangeDelegate != null)
             {
-                this.m_CdromMediaChangeDelegate(a);
+                this.m_CdromMediaChangeDelegate(CdromNum);
                 return;
             }
         }
@@ -443,45 +443,45 @@ namespace WMPLib {
         /// The first argument arrives as a plain object and is not checked or cast before the
         /// handler sees it.
         /// </summary>
-        public void PlaylistChange(object a, WMPLib.WMPPlaylistChangeEventType b) {
+        public void PlaylistChange(object Playlist, WMPLib.WMPPlaylistChangeEventType change) {
             if (m_PlaylistChangeDelegate != null)
             {
-                this.m_PlaylistChangeDelegate(a, b);
+                this.m_PlaylistChangeDelegate(Playlist, change);
                 return;
             }
         }
-        public void CurrentPlaylistChange(WMPLib.WMPPlaylistChangeEventType a) {
+        public void CurrentPlaylistChange(WMPLib.WMPPlaylistChangeEventType change) {
             if (m_CurrentPlaylistChangeDelegate != null)
             {
-                this.m_CurrentPlaylistChangeDelegate(a);
+                this.m_CurrentPlaylistChangeDelegate(change);
                 return;
             }
         }
-        public void CurrentPlaylistItemAvailable(string a) {
+        public void CurrentPlaylistItemAvailable(string bstrItemName) {
             if (m_CurrentPlaylistItemAvailableDelegate != null)
             {
-                this.m_CurrentPlaylistItemAvailableDelegate(a);
+                this.m_CurrentPlaylistItemAvailableDelegate(bstrItemName);
                 return;
             }
         }
-        public void MediaChange(object a) {
+        public void MediaChange(object Item) {
             if (m_MediaChangeDelegate != null)
             {
-                this.m_MediaChangeDelegate(a);
+                this.m_MediaChangeDelegate(Item);
                 return;
             }
         }
-        public void CurrentMediaItemAvailable(string a) {
+        public void CurrentMediaItemAvailable(string bstrItemName) {
             if (m_CurrentMediaItemAvailableDelegate != null)
             {
-                this.m_CurrentMediaItemAvailableDelegate(a);
+                this.m_CurrentMediaItemAvailableDelegate(bstrItemName);
                 return;
             }
         }
-        public void CurrentItemChange(object a) {
+        public void CurrentItemChange(object pdispMedia) {
             if (m_CurrentItemChangeDelegate != null)
             {
-                this.m_CurrentItemChangeDelegate(a);
+                this.m_CurrentItemChangeDelegate(pdispMedia);
                 return;
             }
         }
@@ -496,27 +496,27 @@ namespace WMPLib {
         /// Both strings are forwarded as received. MediaCollectionAttributeStringRemoved below does
         /// the same.
         /// </summary>
-        public void MediaCollectionAttributeStringAdded(string a, string b) {
+        public void MediaCollectionAttributeStringAdded(string bstrAttribName, string bstrAttribVal) {
             if (m_MediaCollectionAttributeStringAddedDelegate != null)
             {
-                this.m_MediaCollectionAttributeStringAddedDelegate(a, b);
+                this.m_MediaCollectionAttributeStringAddedDelegate(bstrAttribName, bstrAttribVal);
                 return;
             }
         }
-        public void MediaCollectionAttributeStringRemoved(string a, string b) {
+        public void MediaCollectionAttributeStringRemoved(string bstrAttribName, string bstrAttribVal) {
             if (m_MediaCollectionAttributeStringRemovedDelegate != null)
             {
-                this.m_MediaCollectionAttributeStringRemovedDelegate(a, b);
+                this.m_MediaCollectionAttributeStringRemovedDelegate(bstrAttribName, bstrAttribVal);
                 return;
             }
         }
         /// <summary>
         /// All three strings are forwarded in the order received, and any of them may be null.
         /// </summary>
-        public void MediaCollectionAttributeStringChanged(string a, string b, string c) {
+        public void MediaCollectionAttributeStringChanged(string bstrAttribName, string bstrOldAttribVal, string bstrNewAttribVal) {
             if (m_MediaCollectionAttributeStringChangedDelegate != null)
             {
-                this.m_MediaCollectionAttributeStringChangedDelegate(a, b, c);
+                this.m_MediaCollectionAttributeStringChangedDelegate(bstrAttribName, bstrOldAttribVal, bstrNewAttribVal);
                 return;
             }
         }
@@ -527,48 +527,48 @@ namespace WMPLib {
                 return;
             }
         }
-        public void PlaylistCollectionPlaylistAdded(string a) {
+        public void PlaylistCollectionPlaylistAdded(string bstrPlaylistName) {
             if (m_PlaylistCollectionPlaylistAddedDelegate != null)
             {
-                this.m_PlaylistCollectionPlaylistAddedDelegate(a);
+                this.m_PlaylistCollectionPlaylistAddedDelegate(bstrPlaylistName);
                 return;
             }
         }
-        public void PlaylistCollectionPlaylistRemoved(string a) {
+        public void PlaylistCollectionPlaylistRemoved(string bstrPlaylistName) {
             if (m_PlaylistCollectionPlaylistRemovedDelegate != null)
             {
-                this.m_PlaylistCollectionPlaylistRemovedDelegate(a);
+                this.m_PlaylistCollectionPlaylistRemovedDelegate(bstrPlaylistName);
                 return;
             }
         }
         /// <summary>
         /// The playlist name and the flag are forwarded together. The flag is not examined here.
         /// </summary>
-        public void PlaylistCollectionPlaylistSetAsDeleted(string a, bool b) {
+        public void PlaylistCollectionPlaylistSetAsDeleted(string bstrPlaylistName, bool varfIsDeleted) {
             if (m_PlaylistCollectionPlaylistSetAsDeletedDelegate != null)
             {
-                this.m_PlaylistCollectionPlaylistSetAsDeletedDelegate(a, b);
+                this.m_PlaylistCollectionPlaylistSetAsDeletedDelegate(bstrPlaylistName, varfIsDeleted);
                 return;
             }
         }
-        public void ModeChange(string a, bool b) {
+        public void ModeChange(string ModeName, bool NewValue) {
             if (m_ModeChangeDelegate != null)
             {
-                this.m_ModeChangeDelegate(a, b);
+                this.m_ModeChangeDelegate(ModeName, NewValue);
                 return;
             }
         }
-        public void MediaError(object a) {
+        public void MediaError(object pMediaObject) {
             if (m_MediaErrorDelegate != null)
             {
-                this.m_MediaErrorDelegate(a);
+                this.m_MediaErrorDelegate(pMediaObject);
                 return;
             }
         }
-        public void OpenPlaylistSwitch(object a) {
+        public void OpenPlaylistSwitch(object pItem) {
             if (m_OpenPlaylistSwitchDelegate != null)
             {
-                this.m_OpenPlaylistSwitchDelegate(a);
+                this.m_OpenPlaylistSwitchDelegate(pItem);
                 return;
             }
         }

@@ -245,59 +245,59 @@ namespace WMPLib
     public _WMPCoreEvents_MediaErrorEventHandler m_MediaErrorDelegate;
     public _WMPCoreEvents_OpenPlaylistSwitchEventHandler m_OpenPlaylistSwitchDelegate;
 
-    public void DomainChange(string a)
+    public void DomainChange(string strDomain)
     {
       if (this.m_DomainChangeDelegate != null)
       {
-        this.m_DomainChangeDelegate(a);
+        this.m_DomainChangeDelegate(strDomain);
       }
     }
 
-    public void StringCollectionChange(object a, WMPStringCollectionChangeEventType b, int c)
+    public void StringCollectionChange(object pdispStringCollection, WMPStringCollectionChangeEventType change, int lCollectionIndex)
     {
       if (this.m_StringCollectionChangeDelegate != null)
       {
-        this.m_StringCollectionChangeDelegate(a, b, c);
+        this.m_StringCollectionChangeDelegate(pdispStringCollection, change, lCollectionIndex);
       }
     }
 
-    public void MediaCollectionMediaAdded(object a)
+    public void MediaCollectionMediaAdded(object pdispMedia)
     {
       if (this.m_MediaCollectionMediaAddedDelegate != null)
       {
-        this.m_MediaCollectionMediaAddedDelegate(a);
+        this.m_MediaCollectionMediaAddedDelegate(pdispMedia);
       }
     }
 
-    public void MediaCollectionMediaRemoved(object a)
+    public void MediaCollectionMediaRemoved(object pdispMedia)
     {
       if (this.m_MediaCollectionMediaRemovedDelegate != null)
       {
-        this.m_MediaCollectionMediaRemovedDelegate(a);
+        this.m_MediaCollectionMediaRemovedDelegate(pdispMedia);
       }
     }
 
-    public void OpenStateChange(int a)
+    public void OpenStateChange(int NewState)
     {
       if (this.m_OpenStateChangeDelegate != null)
       {
-        this.m_OpenStateChangeDelegate(a);
+        this.m_OpenStateChangeDelegate(NewState);
       }
     }
 
-    public void PlayStateChange(int a)
+    public void PlayStateChange(int NewState)
     {
       if (this.m_PlayStateChangeDelegate != null)
       {
-        this.m_PlayStateChangeDelegate(a);
+        this.m_PlayStateChangeDelegate(NewState);
       }
     }
 
-    public void AudioLanguageChange(int a)
+    public void AudioLanguageChange(int LangID)
     {
       if (this.m_AudioLanguageChangeDelegate != null)
       {
-        this.m_AudioLanguageChangeDelegate(a);
+        this.m_AudioLanguageChangeDelegate(LangID);
       }
     }
 
@@ -309,11 +309,11 @@ namespace WMPLib
       }
     }
 
-    public void ScriptCommand(string a, string b)
+    public void ScriptCommand(string scType, string Param)
     {
       if (this.m_ScriptCommandDelegate != null)
       {
-        this.m_ScriptCommandDelegate(a, b);
+        this.m_ScriptCommandDelegate(scType, Param);
       }
     }
 
@@ -325,19 +325,19 @@ namespace WMPLib
       }
     }
 
-    public void Disconnect(int a)
+    public void Disconnect(int Result)
     {
       if (this.m_DisconnectDelegate != null)
       {
-        this.m_DisconnectDelegate(a);
+        this.m_DisconnectDelegate(Result);
       }
     }
 
-    public void Buffering(bool a)
+    public void Buffering(bool Start)
     {
       if (this.m_BufferingDelegate != null)
       {
-        this.m_BufferingDelegate(a);
+        this.m_BufferingDelegate(Start);
       }
     }
 
@@ -349,99 +349,99 @@ namespace WMPLib
       }
     }
 
-    public void Warning(int a, int b, string c)
+    public void Warning(int WarningType, int Param, string Description)
     {
       if (this.m_WarningDelegate != null)
       {
-        this.m_WarningDelegate(a, b, c);
+        this.m_WarningDelegate(WarningType, Param, Description);
       }
     }
 
-    public void EndOfStream(int a)
+    public void EndOfStream(int Result)
     {
       if (this.m_EndOfStreamDelegate != null)
       {
-        this.m_EndOfStreamDelegate(a);
+        this.m_EndOfStreamDelegate(Result);
       }
     }
 
-    public void PositionChange(double a, double b)
+    public void PositionChange(double oldPosition, double newPosition)
     {
       if (this.m_PositionChangeDelegate != null)
       {
-        this.m_PositionChangeDelegate(a, b);
+        this.m_PositionChangeDelegate(oldPosition, newPosition);
       }
     }
 
-    public void MarkerHit(int a)
+    public void MarkerHit(int MarkerNum)
     {
       if (this.m_MarkerHitDelegate != null)
       {
-        this.m_MarkerHitDelegate(a);
+        this.m_MarkerHitDelegate(MarkerNum);
       }
     }
 
-    public void DurationUnitChange(int a)
+    public void DurationUnitChange(int NewDurationUnit)
     {
       if (this.m_DurationUnitChangeDelegate != null)
       {
-        this.m_DurationUnitChangeDelegate(a);
+        this.m_DurationUnitChangeDelegate(NewDurationUnit);
       }
     }
 
-    public void CdromMediaChange(int a)
+    public void CdromMediaChange(int CdromNum)
     {
       if (this.m_CdromMediaChangeDelegate != null)
       {
-        this.m_CdromMediaChangeDelegate(a);
+        this.m_CdromMediaChangeDelegate(CdromNum);
       }
     }
 
-    public void PlaylistChange(object a, WMPPlaylistChangeEventType b)
+    public void PlaylistChange(object Playlist, WMPPlaylistChangeEventType change)
     {
       if (this.m_PlaylistChangeDelegate != null)
       {
-        this.m_PlaylistChangeDelegate(a, b);
+        this.m_PlaylistChangeDelegate(Playlist, change);
       }
     }
 
-    public void CurrentPlaylistChange(WMPPlaylistChangeEventType a)
+    public void CurrentPlaylistChange(WMPPlaylistChangeEventType change)
     {
       if (this.m_CurrentPlaylistChangeDelegate != null)
       {
-        this.m_CurrentPlaylistChangeDelegate(a);
+        this.m_CurrentPlaylistChangeDelegate(change);
       }
     }
 
-    public void CurrentPlaylistItemAvailable(string a)
+    public void CurrentPlaylistItemAvailable(string bstrItemName)
     {
       if (this.m_CurrentPlaylistItemAvailableDelegate != null)
       {
-        this.m_CurrentPlaylistItemAvailableDelegate(a);
+        this.m_CurrentPlaylistItemAvailableDelegate(bstrItemName);
       }
     }
 
-    public void MediaChange(object a)
+    public void MediaChange(object Item)
     {
       if (this.m_MediaChangeDelegate != null)
       {
-        this.m_MediaChangeDelegate(a);
+        this.m_MediaChangeDelegate(Item);
       }
     }
 
-    public void CurrentMediaItemAvailable(string a)
+    public void CurrentMediaItemAvailable(string bstrItemName)
     {
       if (this.m_CurrentMediaItemAvailableDelegate != null)
       {
-        this.m_CurrentMediaItemAvailableDelegate(a);
+        this.m_CurrentMediaItemAvailableDelegate(bstrItemName);
       }
     }
 
-    public void CurrentItemChange(object a)
+    public void CurrentItemChange(object pdispMedia)
     {
       if (this.m_CurrentItemChangeDelegate != null)
       {
-        this.m_CurrentItemChangeDelegate(a);
+        this.m_CurrentItemChangeDelegate(pdispMedia);
       }
     }
 
@@ -453,27 +453,27 @@ namespace WMPLib
       }
     }
 
-    public void MediaCollectionAttributeStringAdded(string a, string b)
+    public void MediaCollectionAttributeStringAdded(string bstrAttribName, string bstrAttribVal)
     {
       if (this.m_MediaCollectionAttributeStringAddedDelegate != null)
       {
-        this.m_MediaCollectionAttributeStringAddedDelegate(a, b);
+        this.m_MediaCollectionAttributeStringAddedDelegate(bstrAttribName, bstrAttribVal);
       }
     }
 
-    public void MediaCollectionAttributeStringRemoved(string a, string b)
+    public void MediaCollectionAttributeStringRemoved(string bstrAttribName, string bstrAttribVal)
     {
       if (this.m_MediaCollectionAttributeStringRemovedDelegate != null)
       {
-        this.m_MediaCollectionAttributeStringRemovedDelegate(a, b);
+        this.m_MediaCollectionAttributeStringRemovedDelegate(bstrAttribName, bstrAttribVal);
       }
     }
 
-    public void MediaCollectionAttributeStringChanged(string a, string b, string c)
+    public void MediaCollectionAttributeStringChanged(string bstrAttribName, string bstrOldAttribVal, string bstrNewAttribVal)
     {
       if (this.m_MediaCollectionAttributeStringChangedDelegate != null)
       {
-        this.m_MediaCollectionAttributeStringChangedDelegate(a, b, c);
+        this.m_MediaCollectionAttributeStringChangedDelegate(bstrAttribName, bstrOldAttribVal, bstrNewAttribVal);
       }
     }
 
@@ -485,51 +485,51 @@ namespace WMPLib
       }
     }
 
-    public void PlaylistCollectionPlaylistAdded(string a)
+    public void PlaylistCollectionPlaylistAdded(string bstrPlaylistName)
     {
       if (this.m_PlaylistCollectionPlaylistAddedDelegate != null)
       {
-        this.m_PlaylistCollectionPlaylistAddedDelegate(a);
+        this.m_PlaylistCollectionPlaylistAddedDelegate(bstrPlaylistName);
       }
     }
 
-    public void PlaylistCollectionPlaylistRemoved(string a)
+    public void PlaylistCollectionPlaylistRemoved(string bstrPlaylistName)
     {
       if (this.m_PlaylistCollectionPlaylistRemovedDelegate != null)
       {
-        this.m_PlaylistCollectionPlaylistRemovedDelegate(a);
+        this.m_PlaylistCollectionPlaylistRemovedDelegate(bstrPlaylistName);
       }
     }
 
-    public void PlaylistCollectionPlaylistSetAsDeleted(string a, bool b)
+    public void PlaylistCollectionPlaylistSetAsDeleted(string bstrPlaylistName, bool varfIsDeleted)
     {
       if (this.m_PlaylistCollectionPlaylistSetAsDeletedDelegate != null)
       {
-        this.m_PlaylistCollectionPlaylistSetAsDeletedDelegate(a, b);
+        this.m_PlaylistCollectionPlaylistSetAsDeletedDelegate(bstrPlaylistName, varfIsDeleted);
       }
     }
 
-    public void ModeChange(string a, bool b)
+    public void ModeChange(string ModeName, bool NewValue)
     {
       if (this.m_ModeChangeDelegate != null)
       {
-        this.m_ModeChangeDelegate(a, b);
+        this.m_ModeChangeDelegate(ModeName, NewValue);
       }
     }
 
-    public void MediaError(object a)
+    public void MediaError(object pMediaObject)
     {
       if (this.m_MediaErrorDelegate != null)
       {
-        this.m_MediaErrorDelegate(a);
+        this.m_MediaErrorDelegate(pMediaObject);
       }
     }
 
-    public void OpenPlaylistSwitch(object a)
+    public void OpenPlaylistSwitch(object pItem)
     {
       if (this.m_OpenPlaylistSwitchDelegate != null)
       {
-        this.m_OpenPlaylistSwitchDelegate(a);
+        this.m_OpenPlaylistSwitchDelegate(pItem);
       }
     }
 
