@@ -17,7 +17,7 @@ namespace WMPLib {
             // If the container has no connection point for this ID, the call fails with a
             // COMException here, before any sink is advised.
             m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(tmp));
+            this.m_ConnectionPoint = tmp;
             // Every add appends one helper and every matching remove takes one out. This list is
             // the only record of the cookies that Unadvise needs.
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
