@@ -28,7 +28,7 @@ Partial Class Form1
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.NewTagToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RemoveTagToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Last500ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LatestQuestionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
@@ -55,7 +55,7 @@ Partial Class Form1
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewTagToolStripMenuItem, Me.RemoveTagToolStripMenuItem, Me.Last500ToolStripMenuItem, Me.AboutToolStripMenuItem, Me.ExitToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewTagToolStripMenuItem, Me.RemoveTagToolStripMenuItem, Me.LatestQuestionsToolStripMenuItem, Me.AboutToolStripMenuItem, Me.ExitToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(162, 114)
         '
@@ -71,11 +71,11 @@ Partial Class Form1
         Me.RemoveTagToolStripMenuItem.Size = New System.Drawing.Size(161, 22)
         Me.RemoveTagToolStripMenuItem.Text = "View All Tags"
         '
-        'Last500ToolStripMenuItem
+        'LatestQuestionsToolStripMenuItem
         '
-        Me.Last500ToolStripMenuItem.Name = "Last500ToolStripMenuItem"
-        Me.Last500ToolStripMenuItem.Size = New System.Drawing.Size(161, 22)
-        Me.Last500ToolStripMenuItem.Text = "Latest Questions"
+        Me.LatestQuestionsToolStripMenuItem.Name = "LatestQuestionsToolStripMenuItem"
+        Me.LatestQuestionsToolStripMenuItem.Size = New System.Drawing.Size(161, 22)
+        Me.LatestQuestionsToolStripMenuItem.Text = "Latest Questions"
         '
         'AboutToolStripMenuItem
         '
@@ -182,7 +182,7 @@ Partial Class Form1
     Friend WithEvents Timer2 As System.Windows.Forms.Timer
     Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker
     Friend WithEvents Timer3 As System.Windows.Forms.Timer
-    Friend WithEvents Last500ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LatestQuestionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Label2 As System.Windows.Forms.Label

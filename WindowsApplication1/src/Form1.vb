@@ -438,7 +438,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Last500ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Last500ToolStripMenuItem.Click
+    Private Sub LatestQuestionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LatestQuestionsToolStripMenuItem.Click
 
         Form8.populateGrid()
         Form8.Visible = True

@@ -53,8 +53,8 @@ Public Class MenuWindowTests
             main.dataGridQueue.Enqueue(text)
         Next
 
-        main.Last500ToolStripMenuItem.PerformClick()
-        main.Last500ToolStripMenuItem.PerformClick()
+        main.LatestQuestionsToolStripMenuItem.PerformClick()
+        main.LatestQuestionsToolStripMenuItem.PerformClick()
 
         Dim latest As WindowsApplication1.Form8 = Forms.Form8
         Assert.True(latest.Visible)
