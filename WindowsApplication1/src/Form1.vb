@@ -94,7 +94,7 @@ Public Class Form1
 
                         ' Tags are escaped for the query string here and unescaped again for
                         ' display. oldTable is keyed by the escaped form.
-                        tagArray.SetValue(Uri.EscapeDataString(CStr(objReader.ReadLine())), arrInd)
+                        tagArray(arrInd) = Uri.EscapeDataString(objReader.ReadLine())
 
                         arrInd += 1
 
@@ -102,7 +102,7 @@ Public Class Form1
 
                         ' Lines past MAX_TAG are read and discarded so the loop reaches the end of
                         ' the file.
-                        Dim layer2 = objReader.ReadLine
+                        objReader.ReadLine()
 
                     End If
 
@@ -181,15 +181,15 @@ Public Class Form1
 
         Next
 
-        ' Both updates read the documents loaded above, so they must run before clearXmlDocArraay
+        ' Both updates read the documents loaded above, so they must run before clearXmlDocArray
         ' replaces them.
         updateOldHashTable()
         updateOldEntryId()
-        clearXmlDocArraay()
+        clearXmlDocArray()
 
-        Dim endTime As TimeSpan = Now - startTime
+        Dim elapsedTime As TimeSpan = Now - startTime
 
-        Console.WriteLine(endTime.ToString())
+        Console.WriteLine(elapsedTime.ToString())
 
     End Sub
 
@@ -240,7 +240,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub clearXmlDocArraay()
+    Private Sub clearXmlDocArray()
 
         ' Each pass starts with new documents, so no slot keeps the previous pass's feed.
         Array.Clear(xmlDoc, 0, xmlDoc.Length)
