@@ -10,14 +10,14 @@ namespace WMPLib {
         /// null and the next add tries again.
         /// </summary>
         private void Init() {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
+            System.Runtime.InteropServices.ComTypes.IConnectionPoint ppCP = null;
             // The Guid(byte[]) constructor needs exactly 16 bytes and reads its first three fields
             // little-endian, so these bytes must stay in this order to name the same interface ID.
-            System.Guid g = new System.Guid(new byte[] { 150, 202, 76, 216, 226, 204, 210, 17, 158, 204, 0, 0, 248, 8, 89, 129 });
+            System.Guid sinkGuid = new System.Guid(new byte[] { 150, 202, 76, 216, 226, 204, 210, 17, 158, 204, 0, 0, 248, 8, 89, 129 });
             // If the container has no connection point for this ID, the call fails with a
             // COMException here, before any sink is advised.
-            m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
-            this.m_ConnectionPoint = tmp;
+            m_ConnectionPointContainer.FindConnectionPoint(ref sinkGuid, out ppCP);
+            this.m_ConnectionPoint = ppCP;
             // Every add appends one helper and every matching remove takes one out. This list is
             // the only record of the cookies that Unadvise needs.
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
